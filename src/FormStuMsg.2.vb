@@ -1,0 +1,4 @@
+Partial Public Class FormStuMsg
+    Inherits System.Windows.Forms.Form
+
+End Class
