@@ -96,6 +96,11 @@ Imports System
 	End Property
 #End Region
 
+	Public Enum Genders
+		Male = 1
+		FeMale = 2
+	End Enum
+
 	Public Sub New()
 		Me._stukind = ""
 		Me._like = ""

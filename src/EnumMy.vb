@@ -128,11 +128,19 @@ End Enum
 
 
 ''' <summary>
-''' An unset variable holds 0 and reads as 男, since no unknown member exists.
+''' Stored as 性别: 1 is 男 and 2 is 女; an unset variable holds 0, which is neither.
 ''' </summary>
 Public Enum EnumSex
-    男 = 0
-    女 = 1
+    男 = 1
+    女 = 2
+End Enum
+
+''' <summary>
+''' Stored as 是否独生子女 and 是否近视: 1 is 是 and 2 is 否; 0 is unset.
+''' </summary>
+Public Enum EnumShifou
+    是 = 1
+    否 = 2
 End Enum
 
 Public Enum Enumperiod

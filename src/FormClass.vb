@@ -31,7 +31,7 @@ Public Class FormClass
             Me.ComboBoxPhase.Items.Add(citem5.ToString)
         Next
         '组建年份下拉列表添加项,毕业年份同
-        For i = 2000 To 2020
+        For i = 2000 To 2050
             Me.ComboBoxCompose.Items.Add(i)
             Me.ComboBoxDiscompose.Items.Add(i)
         Next
@@ -116,7 +116,7 @@ Public Class FormClass
             ElseIf gezzz.基本情况.性别 = EnumSex.女 Then
                 woman += 1
             End If
-            If gezzz.基本情况.在学状态 = EnumStudentState.在学 Then
+            If gezzz.基本情况.在学状态 = EnumStuState.在学 Then
                 retire += 1
             End If
             If gezzz.家庭情况.是否独生子女 = EnumShifou.是 Then

@@ -211,7 +211,7 @@ Partial Public Class FormCourse
     ''' <summary>
     ''' 成绩分布图
     ''' </summary>
-    Private Sub ButtonFb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DalveLio.Click
+    Private Sub ButtonFb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFb.Click
         If SelExamScores.Count = 0 Then
             MessageBox.Show("没有成绩，无法进行统计！")
             Exit Sub

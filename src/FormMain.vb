@@ -234,14 +234,14 @@ Public Class FormMain
     End Sub
 
     ''' <summary>
-    ''' Fills TermsStr(0 to 41): index n is school year 2000 + n \ 2, first term for even n and
-    ''' second for odd n. n = 4 gives the 2002 first term, n = 5 the 2002 second term. TempSave.本学期
-    ''' indexes this table, so TermsStr must hold at least 42 entries.
+    ''' Fills TermsStr(0 to 99): index n is school year 2000 + n \ 2, first term for even n and
+    ''' second for odd n. n = 4 gives the 2002 first term, n = 5 the 2002 second term, n = 99 the
+    ''' 2049 second term. TempSave.本学期 indexes this table, so it must be as long as 学期日期.
     ''' </summary>
     Private Sub SetTermStr()
         Dim str As String
         Dim a As Integer
-        For n As Integer = 0 To 41
+        For n As Integer = 0 To 99
             a = n \ 2
             str = CStr(2000 + a)
             str &= "学年度"

@@ -99,9 +99,9 @@ Partial Public Class FormRtextLst
         ListViewRtext.Items.Clear()
         ListViewRtext.BeginUpdate()
         If RtextOrGrid Then
-            ' Indices below 42 show only entries whose 学期id equals the index. Any higher index
-            ' lists every entry regardless of term.
-            If i < 42 Then
+            ' Indices below TermsStr.Length show only entries whose 学期id equals the index. Any
+            ' higher index lists every entry regardless of term.
+            If i < TermsStr.Length Then
                 Dim MyAddRtext As ClassRtext
                 For Each MyAddRtext In ThisClass.本班文本资料
                     If MyAddRtext.学期id = i Then
@@ -133,7 +133,7 @@ Partial Public Class FormRtextLst
             End If
         Else
 
-            If i < 42 Then
+            If i < TermsStr.Length Then
                 Dim MyAddRtext As DataTablecla
                 For Each MyAddRtext In ThisClass.本班表格资料
                     If MyAddRtext.学期id = i Then

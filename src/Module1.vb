@@ -506,9 +506,9 @@ End Class
     Private _displaykind As Integer
     Private _thisterm As Integer
     ''' <summary>
-    ''' This holds 42 dates, indices 0 to 41.
+    ''' This holds 100 dates, indices 0 to 99, as many as TermsStr.
     ''' </summary>
-    Private _terms(41) As Date
+    Private _terms(99) As Date
     Private _bwindex As Boolean = True
     Private _xpindex As Boolean
     Private _xhindex As Boolean
@@ -542,9 +542,9 @@ End Class
         _thisterm = term
         autumn = True
         startYear = 2000
-        ' This fills 42 start dates: index 0 is 2000-9-1, index 1 is 2001-3-1, index 2 is
-        ' 2001-9-1, and so on up to index 41, which is 2021-3-1.
-        For i = 0 To 41
+        ' This fills 100 start dates: index 0 is 2000-9-1, index 1 is 2001-3-1, index 2 is
+        ' 2001-9-1, and so on up to index 99, which is 2050-3-1.
+        For i = 0 To 99
             If autumn Then
                 _terms(i) = CDate((startYear + i \ 2).ToString() & "-9-1")
             Else

@@ -14,7 +14,7 @@ Module ModuleMain
     Public OpenMM As String
     Public Classes As New ClassClassCollection
     Public Ttimes As Integer
-    Public TermsStr(41) As String
+    Public TermsStr(99) As String
     Public SelClaRtext As ClassRtext
     Public SelClaTable As DataTablecla
     Public DuPwds() As Char
