@@ -38,6 +38,9 @@ Public Class FormAttendance
 
 
         ComboBoxTerm.Items.AddRange(TermsStr)        '怪异的 bug 注意 排除所有 items[-1] 错误
+        ' The change tab's term box is filled here, so a row clicked before that tab was shown
+        ' can select its term.
+        CbXqC.Items.AddRange(TermsStr)
         ' The index is set only when that term exists. Otherwise nothing is selected and the list
         ' stays empty.
         If ComboBoxTerm.Items.Count > TempSave.本学期 Then

@@ -46,6 +46,9 @@ Public Class FormAward
         DealwithListView()
 
         ComboBoxTerm.Items.AddRange(TermsStr)
+        ' The change tab's term box is filled here, so a row clicked before that tab was shown
+        ' can select its term.
+        CbXqC.Items.AddRange(TermsStr)
         ' The saved term is selected only if it is within the list; otherwise no term is selected
         ' and the list stays empty.
         If ComboBoxTerm.Items.Count > TempSave.本学期 Then
@@ -235,7 +238,7 @@ Public Class FormAward
 
     Private Sub TabControlAtt_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TabControlAtt.SelectedIndexChanged
         If TabControlAtt.SelectedTab Is TabPageChg Then
-            ' The edit tab's term box is filled only the first time that tab is shown.
+            ' Load fills the edit tab's term box; the Count check stops duplicate entries.
             If CbXqC.Items.Count = 0 Then
                 CbXqC.Items.AddRange(TermsStr)
             End If

@@ -17,6 +17,9 @@ Partial Public Class FormCourse
     Private Sub FormCourse_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Thisclass = SelClass
         ComboBoxTerm.Items.AddRange(TermsStr)
+        ' The change tab's term box is filled here, so a row clicked before that tab was shown
+        ' can select its term.
+        CbXqC.Items.AddRange(TermsStr)
         ' The stored term index is used only if it exists in the list. Otherwise no term is
         ' selected and ListViewCou stays empty until the user picks one.
         If ComboBoxTerm.Items.Count > TempSave.本学期 Then
@@ -418,7 +421,7 @@ Partial Public Class FormCourse
 
     Private Sub TabControlCou_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControlCou.SelectedIndexChanged
         If TabControlCou.SelectedTab Is TabPageChg Then
-            ' The term list for the edit tab is filled only once, the first time it is needed.
+            ' Load fills the term list for the edit tab; the Count check stops duplicate entries.
             If CbXqC.Items.Count = 0 Then CbXqC.Items.AddRange(TermsStr)
         ElseIf TabControlCou.SelectedTab Is TabPageOther Then
             AddLstHelp()

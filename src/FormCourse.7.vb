@@ -33,7 +33,7 @@ Partial Public Class FormCourse
             ExerciseTbIdC.Text = ""
             ExerciseTbMcC.Text = ""
             ExerciseCbNxC.Text = ""
-            ExamTbSmC.Text = ""
+            ExerciseTbYqC.Text = ""
             SelExercise = Nothing
             Me.SelStuExeres.Clear()
             ExerciseBtnChg.Enabled = False

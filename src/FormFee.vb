@@ -19,6 +19,9 @@ Public Class FormFee
         Me.CbSzC.Items.Add("支出")
         Me.TbIdA.Text = "(自动赋值)"
         Me.ComboBoxTerm.Items.AddRange(TermsStr)
+        ' The change tab's term box is filled here, so a row clicked before that tab was shown
+        ' can select its term.
+        Me.CbXqC.Items.AddRange(TermsStr)
         ' The saved term is selected only when it is within the list. Otherwise no term is
         ' selected and the list stays empty.
         If Me.ComboBoxTerm.Items.Count > TempSave.本学期 Then
@@ -211,7 +214,7 @@ Public Class FormFee
     End Sub
     Private Sub TabControlAtt_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControlAtt.SelectedIndexChanged
         If Me.TabControlAtt.SelectedTab Is Me.TabPageChg Then
-            ' Filled only the first time the change tab is shown.
+            ' Load fills it; the Count check stops duplicate entries.
             If Me.CbXqC.Items.Count = 0 Then Me.CbXqC.Items.AddRange(TermsStr)
         End If
     End Sub

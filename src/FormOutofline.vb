@@ -92,6 +92,9 @@ Public Class FormOutofline
 
         TbIdA.Text = "(自动赋值)"
         ComboBoxTerm.Items.AddRange(ModuleMain.TermsStr)
+        ' The change tab's term box is filled here, so a row clicked before that tab was shown
+        ' can select its term.
+        CbXqC.Items.AddRange(ModuleMain.TermsStr)
         ' Selects the term only when it is in range. Otherwise no term is selected and the list
         ' stays empty.
         If ComboBoxTerm.Items.Count > ModuleMain.TempSave.本学期 Then

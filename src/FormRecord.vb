@@ -37,6 +37,9 @@ Public Class FormRecord
         TbIdA.Text = "(自动赋值)"
 
         ComboBoxTerm.Items.AddRange(TermsStr)
+        ' The change tab's term box is filled here, so a row clicked before that tab was shown
+        ' can select its term.
+        CbXqC.Items.AddRange(TermsStr)
         ' A stored term index out of range leaves no term selected and the list empty.
         If ComboBoxTerm.Items.Count > TempSave.本学期 Then ComboBoxTerm.SelectedIndex = TempSave.本学期
         DealwithListView()
@@ -162,8 +165,7 @@ Public Class FormRecord
     End Sub
 
     Private Sub TabControlRec_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControlRec.SelectedIndexChanged
-        ' The term list is loaded only once, the first time the change tab is shown; the Count
-        ' check stops duplicate entries.
+        ' Load fills the term list; the Count check stops duplicate entries.
         If TabControlRec.SelectedTab Is TabPageChg AndAlso CbXqC.Items.Count = 0 _
           Then CbXqC.Items.AddRange(TermsStr)
     End Sub
