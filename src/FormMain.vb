@@ -166,8 +166,8 @@ Public Class FormMain
             ShowWeekEtc()
             SttBarWidth = True
 
-            ' Visibility follows the TempSave settings through data binding, so changing a setting
-            ' shows or hides these at once.
+            ' Visibility follows the TempSave settings through data binding; 界面设置 applies a
+            ' change when it closes.
             TextBoxBw.DataBindings.Add("Visible", TempSave, "显示备忘")
             PanelPto.DataBindings.Add("Visible", TempSave, "显示学生相片")
             SttBar.DataBindings.Add("Visible", TempSave, "显示状态栏")
@@ -727,6 +727,20 @@ Handles MenuItemDisCla.Click
             ToolBarShenVisible(MenuItemStudent.Enabled)
         End If
         SttBar.Panels(0).Text = ois
+        ' The memo box shows the selected class's memo without marking the class changed; typing
+        ' from then on stores it. The photo panel shows a selected student's photo.
+        BwChg = False
+        If TypeOf tmpo Is ClassClass Or TypeOf tmpo Is ClassStudent Then
+            TextBoxBw.Text = SelClass.工作备忘
+        Else
+            TextBoxBw.Text = ""
+        End If
+        BwChg = True
+        If TypeOf tmpo Is ClassStudent Then
+            PtBStu.Image = SelStudent.基本情况.相片
+        Else
+            PtBStu.Image = Nothing
+        End If
     End Sub
 
     Public Sub ToolBarBanVisible(ByVal Ena As Boolean)
@@ -1142,6 +1156,8 @@ Handles MenuItemAbout.Click
         Dim fChild As Form = CType(childNod, Form)
         If Not IsNothing(CType(fChild, Form).ActiveControl) Then
             Dim ctrl As Control = CType(childNod, Form).ActiveControl
+            ' Under Mono a focused list view reports its inner item control.
+            If TypeOf ctrl.Parent Is ListView Then ctrl = ctrl.Parent
             ' Only a ListView or ListBox that has focus in the active child window can be
             ' exported.
             If TypeOf ctrl Is Windows.Forms.ListView Or TypeOf ctrl Is Windows.Forms.ListBox Then
@@ -1504,6 +1520,11 @@ end1:
                 MessageBox.Show(ex.Message)
             End Try
         End With
+        ' Mono's bindings do not follow TempSave by themselves, so the settings are applied here.
+        TextBoxBw.Visible = TempSave.显示备忘
+        PanelPto.Visible = TempSave.显示学生相片
+        SttBar.Visible = TempSave.显示状态栏
+        LstHelp.Visible = TempSave.显示帮助栏
     End Sub
 
     Private Sub MenuItemClaSit_Click _

@@ -8,7 +8,7 @@
 Public MustInherit Class UiTest
     Implements IDisposable
 
-    Protected ReadOnly Main As FormMain
+    Protected Main As FormMain
     ''' <summary>The texts of the message boxes closed so far, in order.</summary>
     Protected ReadOnly Shown As New List(Of String)
     Private ReadOnly Pending As New Queue(Of Action(Of Form))
@@ -17,6 +17,17 @@ Public MustInherit Class UiTest
 
     Protected Sub New()
         IO.File.Delete(Application.StartupPath & "/scstemp.scs")
+        Watch.Start()
+        Start()
+    End Sub
+
+    ''' <summary>Closes the main window and starts the program again, as a new run would.</summary>
+    Protected Sub Restart()
+        Shutdown()
+        Start()
+    End Sub
+
+    Private Sub Start()
         TempSave = New ClassSetting
         Classes.Clear()
         SelClass = Nothing
@@ -26,7 +37,6 @@ Public MustInherit Class UiTest
         FormMain.SttBar.Panels.Clear()
         FormMain.LstHelp.DataBindings.Clear()
         FormMain.LstHelp.Items.Clear()
-        Watch.Start()
         Main = New FormMain()
         Main.Show()
         Application.DoEvents()
@@ -99,17 +109,21 @@ Public MustInherit Class UiTest
         Return Main.MdiChildren.OfType(Of T)().Last()
     End Function
 
-    Public Overridable Sub Dispose() Implements IDisposable.Dispose
-        Watch.Stop()
-        Watch.Dispose()
-        For Each f As Form In Main.MdiChildren
-            f.Dispose()
+    Private Sub Shutdown()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If f IsNot Main Then f.Dispose()
         Next
         Classes.Clear()
         ' The status bar and help list are shared by every main window: kept for the next one.
         Main.Controls.Remove(FormMain.SttBar)
         Main.Controls.Remove(FormMain.LstHelp)
         Main.Dispose()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Watch.Stop()
+        Watch.Dispose()
+        Shutdown()
         Assert.Equal(0, Pending.Count)
         Assert.DoesNotContain(Shown, Function(s) s.StartsWith("unexpected"))
     End Sub
