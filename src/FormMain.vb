@@ -943,11 +943,12 @@ Handles MenuItemStuDiao.Click
                         TreeViewM.BeginUpdate()
                         ' Selecting the parent raises AfterSelect for the source class, so
                         ' SelClass is the class the student left. The loop below then drops nodes
-                        ' whose student that class no longer holds.
+                        ' whose student that class no longer holds; it walks a copy, since it
+                        ' removes nodes from the collection.
                         TreeViewM.SelectedNode = TreeViewM.SelectedNode.Parent
                         Dim tnodeSe As TreeNode = TreeViewM.SelectedNode
                         Dim Tnode As TreeNode
-                        For Each Tnode In tnodeSe.Nodes
+                        For Each Tnode In New ArrayList(tnodeSe.Nodes)
                             If Not SelClass.各学生.Contains(CType(Tnode.Tag, ClassStudent)) Then
                                 Tnode.Remove()
                             End If
@@ -966,10 +967,9 @@ Handles MenuItemStuDiao.Click
                                     namstr = acla.基本情况.姓名
                                     Dim nod2 As Windows.Forms.TreeNode
                                     For Each nod2 In nod.Nodes
-                                        ' Nodes are matched to students by node text against the
-                                        ' name; only a student with no matching node gets a new
-                                        ' one.
-                                        If nod2.Text = namstr Then
+                                        ' Nodes are matched to students by their Tag; only a
+                                        ' student with no node gets a new one.
+                                        If nod2.Tag Is acla Then
                                             ToBeRfsh = False
                                             Exit For
                                         End If

@@ -95,7 +95,7 @@ aa:     Next
     Private Sub ButtonAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAdd.Click
         Dim od As New OpenFileDialog
         od.DefaultExt = ".jpg"
-        od.Filter = "图片文件 (*.JPG;*.GIF)|*.JPG;*.GIF"
+        od.Filter = "图片文件 (*.JPG;*.GIF)|*.JPG;*.GIF;*.jpg;*.gif"
         Dim DR As DialogResult = od.ShowDialog
         If DR = DialogResult.OK Then
             PtBStu.Image = New Bitmap(od.FileName)
@@ -179,14 +179,14 @@ aa:     Next
         Next
     End Sub
 
-    Private Sub TbDhZx_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbDhZx.TextChanged
+    Private Sub TbDhZx_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbDhZx.Leave
         If Chg = False Then Exit Sub       '窗口未加载完
         If TbDhZx.Text.Trim() = "" Then Exit Sub        '无代号
 
         Dim StuX As ClassStudent
         For Each StuX In ThisStu.所在班.各学生
-            ' The text is compared exactly as typed, without Trim, and only against the other
-            ' students. Emptying the box runs this handler again, which stops at the empty check.
+            ' Checked when the user leaves the box. The text is compared exactly as typed, without
+            ' Trim, and only against the other students.
             If StuX IsNot ThisStu And StuX.在校情况.代号 = TbDhZx.Text Then
                 MessageBox.Show("代号与学生" & StuX.基本情况.姓名 & "重复！请重新输入。")
                 TbDhZx.Text = ""
@@ -195,14 +195,13 @@ aa:     Next
         Next
     End Sub
 
-    Private Sub TbKh_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbKh.TextChanged
+    Private Sub TbKh_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbKh.Leave
         If Chg = False Then Exit Sub       '窗口未加载完
         If TbKh.Text.Trim() = "" Then Exit Sub      '无考号
 
         Dim StuX As ClassStudent
         For Each StuX In ThisStu.所在班.各学生
-            ' As with the code, clearing the box on a duplicate runs this handler again, and the
-            ' empty check ends it.
+            ' As with the code, checked when the user leaves the box.
             If StuX IsNot ThisStu And StuX.在校情况.考号 = TbKh.Text Then
                 MessageBox.Show("考号与学生" & StuX.基本情况.姓名 & "重复！请重新输入。")
                 TbKh.Text = ""

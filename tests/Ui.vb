@@ -73,7 +73,14 @@ Public MustInherit Class UiTest
                 f.BeginInvoke(Sub() f.DialogResult = DialogResult.Cancel)
             Else
                 Dim act As Action(Of Form) = Pending.Dequeue()
-                f.BeginInvoke(Sub() act(f))
+                f.BeginInvoke(Sub()
+                                  Try
+                                      act(f)
+                                  Catch ex As Exception
+                                      Shown.Add("unexpected error: " & ex.ToString())
+                                      f.DialogResult = DialogResult.Cancel
+                                  End Try
+                              End Sub)
             End If
         Next
     End Sub
