@@ -173,6 +173,7 @@ Partial Public Class FormClaTbl
                 colstyle.HeaderText = newcol.ColumnName
                 colstyle.MappingName = newcol.ColumnName
                 If Not ThisStyle.GridColumnStyles.Contains(colstyle) Then ThisStyle.GridColumnStyles.Add(colstyle)
+                Rebind()
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try
@@ -314,6 +315,7 @@ Partial Public Class FormClaTbl
                 ' This removes the style at the same index, which relies on styles matching the
                 ' table's column order.
                 ThisStyle.GridColumnStyles.RemoveAt(i)
+                Rebind()
                 DGrid.Update()
                 ThisStyle.AllowSorting = True
             End If
@@ -339,6 +341,7 @@ Partial Public Class FormClaTbl
             ' binds.
             ThisStyle.GridColumnStyles(i).MappingName = ColumnN
             ThisStyle.GridColumnStyles(i).HeaderText = ColumnN
+            Rebind()
         Catch ex As Exception
             MessageBox.Show(ex.Message & "无法更改列标题。")
         End Try
@@ -436,5 +439,15 @@ Partial Public Class FormClaTbl
         colstyle.HeaderText = newcol.ColumnName
         colstyle.MappingName = newcol.ColumnName
         If Not ThisStyle.GridColumnStyles.Contains(colstyle) Then ThisStyle.GridColumnStyles.Add(colstyle)
+        Rebind()
+    End Sub
+
+    ''' <summary>
+    ''' Binds the grid to the table again once the column styles follow a column change, so the
+    ''' grid lays out the new columns at once; Mono's DataGrid does so only when the table changes.
+    ''' </summary>
+    Sub Rebind()
+        DGrid.DataSource = Nothing
+        DGrid.DataSource = ThisTbl.表格
     End Sub
 End Class

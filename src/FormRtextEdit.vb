@@ -215,14 +215,9 @@ Public Class FormRtextEdit
             '使文本框重获焦点
             Me.RTbEdit.Focus()
         End With
-        ' Format changes flag the owner by mode, the same way RTbEdit_TextChanged does.
-        If Me.FrmKind = "考试试卷" Then
-            Me.Acourse.Changed = True
-        ElseIf Me.FrmKind = "作业内容" Then
-            Me.Acourse.Changed = True
-        Else
-            Call Me.WhenChged()
-        End If
+        ' A format change is stored the way typing is; Mono's RichTextBox raises no TextChanged
+        ' for it.
+        Call Me.RTbEdit_TextChanged(sender, e)
     End Sub
 
     Private Sub ButtonYs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonYs.Click
@@ -232,13 +227,7 @@ Public Class FormRtextEdit
             '使文本框重获焦点
             Me.RTbEdit.Focus()
         End With
-        If Me.FrmKind = "考试试卷" Then
-            Me.Acourse.Changed = True
-        ElseIf Me.FrmKind = "作业内容" Then
-            Me.Acourse.Changed = True
-        Else
-            Call Me.WhenChged()
-        End If
+        Call Me.RTbEdit_TextChanged(sender, e)
     End Sub
 
 

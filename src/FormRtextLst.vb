@@ -197,8 +197,10 @@ Partial Public Class FormRtextLst
         If RtextName.Length > 0 Then
             Dim MyAddRtext As New ClassRtext
             MyAddRtext.班文本名 = RtextName
-            ' The new entry takes the currently selected combo index as its term id.
+            ' The new entry takes the currently selected combo index as its term id; under 存在的所有
+            ' it takes the current term.
             MyAddRtext.学期id = ComboBoxTerm.SelectedIndex
+            If MyAddRtext.学期id >= TermsStr.Length Then MyAddRtext.学期id = TempSave.本学期
             ThisClass.本班文本资料.Add(MyAddRtext)
             ThisClass.Saved = True
             Dim sitem(4) As String
@@ -274,8 +276,11 @@ Partial Public Class FormRtextLst
     Private Sub BtnNewGrid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNewGrid.Click
         Dim GridName As String = InputBox("请输入表格主题", "表格主题")
         If GridName.Length > 0 Then
-            ' The term index is passed to the constructor instead of being set afterwards.
-            Dim MyAddGrid As New DataTablecla(ComboBoxTerm.SelectedIndex)
+            ' The term index is passed to the constructor instead of being set afterwards; under
+            ' 存在的所有 it is the current term.
+            Dim termId As Integer = ComboBoxTerm.SelectedIndex
+            If termId >= TermsStr.Length Then termId = TempSave.本学期
+            Dim MyAddGrid As New DataTablecla(termId)
             MyAddGrid.主题 = GridName
             ThisClass.本班表格资料.Add(MyAddGrid)
             ThisClass.Saved = True
