@@ -28,7 +28,9 @@ Public Class ClassExcelIO
             Dim intRows, intColumns As Integer
             Dim i, j As Integer
 
-            intRows = FromTable.Rows.Count
+            ' Rows deleted but not yet accepted are left out.
+            Dim rows As DataRow() = FromTable.Select()
+            intRows = rows.Length
             intColumns = FromTable.Columns.Count
 
             ' Excel cells are 1-based. Row 1 takes the column names and DataTable row 0 goes
@@ -40,7 +42,7 @@ Public Class ClassExcelIO
                 For j = 1 To intColumns
                     ' Every value is written as text. Null cells become empty, since
                     ' DBNull.ToString returns "".
-                    xlSheet.Cells(i + 1, j) = FromTable.Rows(i - 1).Item(j - 1).ToString
+                    xlSheet.Cells(i + 1, j) = rows(i - 1).Item(j - 1).ToString
                 Next
             Next
             ' Shown only after all cells are written. The workbook stays open for the user and

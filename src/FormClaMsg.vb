@@ -148,12 +148,13 @@ Public Class FormClaMsg
         Me.RoomDis(Jd)
 
         '设置panelseats的长宽
-        hwg = 22 * (Me.ThisClass.座位排数)
+        ' The stored counts are one below the numbers of rows and columns.
+        hwg = 22 * (Me.ThisClass.座位排数 + 1)
         If hwg > 208 Then
             XStartT += (hwg - 188)
         End If
 
-        wwg = 56 * Me.ThisClass.座位列数
+        wwg = 56 * (Me.ThisClass.座位列数 + 1)
         If wwg > 456 Then
             XStartF += (wwg - 456)
         End If
@@ -968,7 +969,11 @@ Public Class FormClaMsg
             ' Turned off while the row is copied into the combos, so loading does not write
             ' back to the student.
             Me.BedCanChange = False
+            ' Selections are cleared first: Mono keeps them when Text is set, and picking the
+            ' same item again would then raise no event.
+            Me.CbbHouse.SelectedIndex = -1
             Me.CbbHouse.Text = DateRow.SubItems(3).Text
+            Me.CbbBed.SelectedIndex = -1
             Me.CbbBed.Text = DateRow.SubItems(4).Text
             Me.BedCanChange = True
 
@@ -976,7 +981,7 @@ Public Class FormClaMsg
         End If
     End Sub
 
-    Private Sub CbbHouse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CbbHouse.TextChanged
+    Private Sub CbbHouse_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CbbHouse.TextChanged, CbbHouse.SelectedIndexChanged
         If Me.BedCanChange = True Then
             Dim StuName As String = Me.TbMing.Text
             Dim bStu As ClassStudent
@@ -1139,8 +1144,13 @@ Public Class FormClaMsg
         Me.BGSelStu = Me.ThisClass.GetStuFromName(mSName)
         '检查用户时候点击了从列表中选择学生姓名还是自己输入学生姓名
         If Not IsNothing(Me.BGSelStu) Then
+            ' Selections are cleared first: Mono keeps them when Text is set, and would then
+            ' raise no event for the same duty.
+            Me.CbXrgb.SelectedIndex = -1
             Me.CbXrgb.Text = Me.BGSelStu.在校情况.现任干部
+            Me.CbXrgb1.SelectedIndex = -1
             Me.CbXrgb1.Text = Me.BGSelStu.在校情况.兼任干部1
+            Me.CbXrgb2.SelectedIndex = -1
             Me.CbXrgb2.Text = Me.BGSelStu.在校情况.兼任干部2
         End If
         Me.BanGanChg = True
@@ -1149,13 +1159,15 @@ Public Class FormClaMsg
 #Region "cbxrgb1和cbxrgb2的显示"
 
     '对Cbxrgb1和Cbxrgb2的显示验证，当CbXrgb为空，Cbxrgb1和Cbxrgb2也为空，他们的父类不可见
-    Private Sub CbXrgb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CbXrgb.TextChanged
+    Private Sub CbXrgb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CbXrgb.TextChanged, CbXrgb.SelectedIndexChanged
         If Me.CbXrgb.Text.Trim.Length > 0 Then
             Me.PanelJ1.Visible = True
         Else
             Me.PanelJ1.Visible = False
+            Me.CbXrgb1.SelectedIndex = -1
             Me.CbXrgb1.Text = ""
             Me.PanelJ2.Visible = False
+            Me.CbXrgb2.SelectedIndex = -1
             Me.CbXrgb2.Text = ""
         End If
         If (Me.BanGanChg = True) And Not IsNothing(Me.BGSelStu) Then
@@ -1170,13 +1182,14 @@ Public Class FormClaMsg
     End Sub
 
     '对Cbxrgb2的显示验证
-    Private Sub CbXrgb1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CbXrgb1.TextChanged
+    Private Sub CbXrgb1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CbXrgb1.TextChanged, CbXrgb1.SelectedIndexChanged
         ' Visible is False while PanelJ1 is hidden, so an empty main duty also hides and
         ' clears the third combo.
         If Me.CbXrgb1.Visible = True And Me.CbXrgb1.Text.Trim.Length > 0 Then
             Me.PanelJ2.Visible = True
         Else
             Me.PanelJ2.Visible = False
+            Me.CbXrgb2.SelectedIndex = -1
             Me.CbXrgb2.Text = ""
         End If
         If (Me.BanGanChg = True) And Not IsNothing(Me.BGSelStu) Then
@@ -1188,7 +1201,7 @@ Public Class FormClaMsg
     End Sub
 
     '保存CbXrgb2的当前选项
-    Private Sub CbXrgb2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CbXrgb2.TextChanged
+    Private Sub CbXrgb2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CbXrgb2.TextChanged, CbXrgb2.SelectedIndexChanged
 
         If (Me.BanGanChg = True) And Not IsNothing(Me.BGSelStu) Then
             Me.BGSelStu.在校情况.兼任干部2 = Me.CbXrgb2.Text

@@ -37,9 +37,9 @@ Public Class FormCouplan
         DGridCouPlan.DataSource = ThisClass.本班表格()
         DGridCouPlan.DataMember = "couplan"
         DGridCouPlan.ResumeLayout()
-        ' Drops edits left pending from earlier, so the check in Closing counts only this
-        ' session's changes.
-        ThisClass.本班表格.Tables("couplan").RejectChanges()
+        ' Commits edits left pending from earlier (a class saved while this window was open
+        ' holds them), so the check in Closing counts only this session's changes.
+        ThisClass.本班表格.Tables("couplan").AcceptChanges()
 
         FormMain.LstHelp.Items.Clear()
         FormMain.LstHelp.Items.AddRange(HelpHsh("formcouplan"))
@@ -167,7 +167,7 @@ Public Class FormCouplan
 
     End Sub
 
-    Private Sub CbbIn_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CbbIn.TextChanged
+    Private Sub CbbIn_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CbbIn.TextChanged, CbbIn.SelectedIndexChanged
         ' isEditing is False while CurrentCellChanged loads the cell text into CbbIn, so that load
         ' is not written back as an edit.
         If (DGridCouPlan.CurrentCell.ColumnNumber > 1 And isEditing) Then
@@ -182,8 +182,8 @@ Public Class FormCouplan
         If DGridCouPlan.CurrentCell.ColumnNumber > 1 And DGridCouPlan.CurrentCell.RowNumber < ThisClass.本班表格.Tables(0).Rows.Count Then
 
             CbbIn.Visible = False
-            ' Width 0 keeps the combo out of sight until Paint sizes it to the cell.
-            CbbIn.Width = 0
+            ' Sized to the cell here too, since Mono's DataGrid raises no Paint.
+            CbbIn.Width = DGridCouPlan.GetCurrentCellBounds.Width
 
             isEditing = False
 
@@ -191,7 +191,9 @@ Public Class FormCouplan
             CbbIn.Top = DGridCouPlan.GetCurrentCellBounds.Top
 
             ' Concatenating with "" turns the cell value into text, so an empty cell shows an
-            ' empty combo.
+            ' empty combo. The selection is cleared first: Mono keeps it when Text is set, and
+            ' picking the same course again would then raise no event.
+            CbbIn.SelectedIndex = -1
             CbbIn.Text = DGridCouPlan.Item(DGridCouPlan.CurrentCell) & ""
 
             CbbIn.Visible = True
@@ -273,7 +275,7 @@ Public Class FormCouplan
             If ThisClass.本班表格.Tables(0).GetChanges.Rows.Count > 0 Then ThisClass.Saved = True
         End If
 
-        ' Committed here, so the RejectChanges in Load on the next open keeps these edits.
+        ' Committed here, so the next open starts from these edits.
         ThisClass.本班表格.Tables(0).AcceptChanges()
 
     End Sub
