@@ -103,4 +103,148 @@ Public Class MainTests
         Assert.StartsWith("学号" & vbTab & "姓名", rows(0))
         Assert.Contains("李四", rows(2))
     End Sub
+
+    <Fact> Sub PasswordProtectedClassOpensOnlyWithItsPassword()
+        Dim cla As ClassClass = NewClass("一班", "张三")
+        Main.MenuItemDisCla.PerformClick()
+        OnModal(Sub(f As Form)
+                    Dim p As FormOpenPwd = CType(f, FormOpenPwd)
+                    p.TextBoxNew.Text = "abc"
+                    p.TextBoxNew2.Text = "abc"
+                    p.ButtonOk.PerformClick()
+                End Sub, Reply(DialogResult.OK))
+        Child(Of FormClass)().ButtonHigh.PerformClick()
+        Assert.Equal("abc", cla.打开密码)
+        Dim path As String = IO.Path.GetTempPath() & "一班.cla"
+        cla.WriteFile(path)
+        Classes.Clear()
+        Main.TreeViewM.Nodes.Clear()
+        For Each pwd As String In {"abd", "abc"}
+            OnModal(Choose(path), Sub(f As Form)
+                                      Dim p As FormOpenPwd = CType(f, FormOpenPwd)
+                                      p.TbInput.Text = pwd
+                                      p.ButtonOn.PerformClick()
+                                  End Sub)
+            If pwd = "abd" Then OnModal(Reply(DialogResult.OK))
+            Main.MenuItemOpenCla.PerformClick()
+            Pump()
+        Next
+        Assert.Equal("密码错误，无法打开该班文件！", Shown(1))
+        Assert.Equal(1, Classes.Count)
+        Assert.Equal("张三", Classes(0).各学生(0).基本情况.姓名)
+        Assert.Equal("一班", Main.TreeViewM.SelectedNode.Text)
+    End Sub
+
+    <Fact> Sub CancelKeepsAnEditedClassOpen()
+        Dim cla As ClassClass = NewClass("一班", "张三")
+        cla.WriteFile(IO.Path.GetTempFileName())
+        cla.Saved = True
+        OnModal(Reply(DialogResult.Cancel))
+        Main.MenuItemCloseCla.PerformClick()
+        OnModal(Reply(DialogResult.Cancel))
+        Main.MenuItemEnd.PerformClick()
+        Assert.Equal({"一班存在未保存的编辑！" & vbLf & "是否要保存班文件？", "一班存在未保存的编辑！" & vbLf & "是否要保存班文件？"}, Shown)
+        Assert.True(Main.Visible)
+        Assert.Same(cla, Classes(0))
+        Assert.Equal(1, Main.TreeViewM.Nodes.Count)
+    End Sub
+
+    <Fact> Sub WindowMenuArrangesAndClosesChildren()
+        NewClass("一班", "张三")
+        Main.MenuItemDisCla.PerformClick()
+        Main.MenuItemClaList.PerformClick()
+        Main.MenuItemTileV.PerformClick()
+        Pump()
+        Dim a As Form = Main.MdiChildren(0), b As Form = Main.MdiChildren(1)
+        Assert.False(a.Bounds.IntersectsWith(b.Bounds))
+        Main.MenuItemCascade.PerformClick()
+        Pump()
+        Assert.True(a.Bounds.IntersectsWith(b.Bounds))
+        Main.MenuItemCloseAll.PerformClick()
+        Pump()
+        Assert.Empty(Main.MdiChildren)
+    End Sub
+
+    <Fact> Sub RegistrationCodeIsCheckedAndStoredButDoesNotRegister()
+        Dim file As String = Application.StartupPath & "/SerNumP.txt"
+        IO.File.Delete(file)
+        Restart()
+        OnModal(Sub(f As Form)
+                    Dim r As FormPwd = CType(f, FormPwd)
+                    r.TextBoxPwd.Text = "12ab"
+                    r.ButtonCheck.PerformClick()
+                    r.TextBoxPwd.Text = "123456789012"
+                    r.ButtonCheck.PerformClick()
+                End Sub, Reply(DialogResult.OK), Reply(DialogResult.OK))
+        Main.MenuItemreg.PerformClick()
+        Assert.Equal("非法注册码，无法注册！", Shown(0))
+        Assert.StartsWith("程序已接纳注册码！", Shown(1))
+        Assert.Equal("123456789012", ModuleReg.ReadPwd())
+        Assert.False(ModuleReg.CheckPwd(ModuleReg.ReadPwd().ToCharArray()))
+        IO.File.Delete(file)
+        Main.MenuItemAbout.PerformClick()
+        Dim about As FormAbout = Application.OpenForms.OfType(Of FormAbout)().Single()
+        Assert.Equal(ModuleReg.SerNum, about.TextBoxXl.Text)
+    End Sub
+
+    <Fact> Sub OneStudentIsAddedAndADuplicateNameRefused()
+        Dim cla As ClassClass = NewClass("一班", "张三")
+        OnModal(Type("李四"), Reply(DialogResult.OK), Type("李四"), Reply(DialogResult.OK))
+        Main.MenuItemAddStu.PerformClick()
+        Main.MenuItemAddStu.PerformClick()
+        Assert.Equal({"成功添加一名学生！", "该班内已存在相同的学生名！请重新输入。"}, Shown)
+        Assert.Equal(2, cla.各学生.Count)
+        Assert.Equal(2, Main.TreeViewM.Nodes(0).Nodes.Count)
+        Assert.Equal(cla.组建年份 + 2000, cla.各学生(1).入学资料.入学时间.Year)
+    End Sub
+
+    <Fact> Sub ManyStudentsAreAddedAndDuplicatesListed()
+        Dim cla As ClassClass = NewClass("一班", "张三")
+        OnModal(Sub(f As Form)
+                    Dim i As FormInput = CType(f, FormInput)
+                    i.TextBoxInput.Text = "李四" & vbCrLf & "张三" & vbCrLf & vbCrLf & "王五" & vbCrLf & "李四"
+                    i.ButtonOK.PerformClick()
+                End Sub, Reply(DialogResult.OK), Reply(DialogResult.OK))
+        Main.MenuItemAddStuLot.PerformClick()
+        Assert.Equal({"未被添加的重复的学生名：张三、李四", "成功添加2名学生"}, Shown)
+        Assert.Equal({"张三", "李四", "王五"}, cla.各学生.Cast(Of ClassStudent).Select(Function(s) s.基本情况.姓名))
+        Assert.Equal(3, Main.TreeViewM.Nodes(0).Nodes.Count)
+    End Sub
+
+    <Fact> Sub StudentDataColumnsLandOnTheRightStudents()
+        Dim cla As ClassClass = NewClass("一班", "张三", "李四", "王五")
+        Dim input As New Dictionary(Of Integer, String) From {
+            {0, "张三 7" & vbLf & "李四 8" & vbLf & "王五 7"},
+            {3, "张三 男" & vbLf & "李四 女" & vbLf & "王五 未知"},
+            {4, "李四 2010-5-6" & vbLf & "王五 明天"}}
+        For Each item As KeyValuePair(Of Integer, String) In input
+            OnModal(Sub(f As Form)
+                        Dim i As FormInput = CType(f, FormInput)
+                        i.ComboBoxXj.SelectedIndex = item.Key
+                        i.TextBoxInput.Text = item.Value
+                        i.ButtonOK.PerformClick()
+                        i.ButtonCancel.PerformClick()
+                    End Sub, Reply(DialogResult.Yes), Reply(DialogResult.OK))
+            Main.MenuItemAddXj.PerformClick()
+        Next
+        Assert.Equal({"成功加入2条学号信息！", "成功加入2条性别信息！", "成功加入1条出生日期信息！"}, Shown.Where(Function(s) s.StartsWith("成功")))
+        Assert.Equal({7, 8, 0}, cla.各学生.Cast(Of ClassStudent).Select(Function(s) s.在校情况.学号))
+        Assert.Equal({1, 2, 0}, cla.各学生.Cast(Of ClassStudent).Select(Function(s) s.基本情况.性别))
+        Assert.Equal(#5/6/2010#, cla.各学生(1).基本情况.出生日期)
+        Assert.Equal(#1/1/1990#, cla.各学生(2).基本情况.出生日期)
+    End Sub
+
+    <Fact> Sub DeletedStudentLeavesClassAndTree()
+        Dim cla As ClassClass = NewClass("一班", "张三", "李四")
+        cla.本班考试成绩.Add(New ClassScore With {.学生id = cla.各学生(0).学生ID})
+        SelectStudent(cla.各学生(0))
+        Main.MenuItemStuMsg.PerformClick()
+        OnModal(Reply(DialogResult.Yes), Reply(DialogResult.OK))
+        Main.MenuItemStuDel.PerformClick()
+        Assert.Equal({"李四"}, cla.各学生.Cast(Of ClassStudent).Select(Function(s) s.基本情况.姓名))
+        Assert.Equal({"李四"}, Main.TreeViewM.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+        Assert.Equal(0, cla.本班考试成绩.Count)
+        Assert.Empty(Main.MdiChildren)
+        Assert.Null(SelStudent)
+    End Sub
 End Class

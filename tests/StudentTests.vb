@@ -58,16 +58,8 @@ Public Class StudentTests
         Assert.Equal("", cla.各学生(1).在校情况.考号)
     End Sub
 
-    Private Shared Sub Settle()
-        For i As Integer = 1 To 50
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Next
-    End Sub
-
     <Fact> Sub PhotosOfEitherCaseAreOfferedAndLoad()
-        ' One folder for every run, since Mono's dialog reopens in the last folder. It hangs when it
-        ' is closed or moved while drawing thumbnails of photos, so it is given time for them.
+        ' One folder for every run, since Mono's dialog reopens in the last folder.
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "dalvelio-photos")
         IO.Directory.CreateDirectory(dir)
         Using b As New Bitmap(6, 4)

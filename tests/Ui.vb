@@ -63,6 +63,8 @@ Public MustInherit Class UiTest
     End Function
 
     Private Sub Watch_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Watch.Tick
+        ' A file dialog shows the same window each time.
+        Seen.RemoveAll(Function(f) Not f.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             If Not f.Modal OrElse Not f.Visible OrElse Seen.Contains(f) Then Continue For
             Seen.Add(f)
@@ -82,6 +84,26 @@ Public MustInherit Class UiTest
                                   End Try
                               End Sub)
             End If
+        Next
+    End Sub
+
+    ''' <summary>Picks a file in Mono's file dialog by typing its full path.</summary>
+    Protected Function Choose(ByVal path As String) As Action(Of Form)
+        Return Sub(d As Form)
+                   Settle()
+                   d.Controls.OfType(Of ComboBox)().Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = path
+                   d.Controls.OfType(Of Button)().First(Function(c) c.Text = "Open" Or c.Text = "Save").PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' Lets a file dialog finish drawing thumbnails of photos: Mono's hangs when it is closed or
+    ''' moved to another folder while it draws them.
+    ''' </summary>
+    Protected Shared Sub Settle()
+        For i As Integer = 1 To 50
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
         Next
     End Sub
 
