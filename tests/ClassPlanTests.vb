@@ -102,4 +102,21 @@ Public Class ClassPlanTests
         Next
         Assert.Equal("学习委员", Cla.各学生(0).在校情况.兼任干部1)
     End Sub
+
+    <Fact> Sub CadreTitleAndRoomAddedInSettingsAreOffered()
+        For Each tab As String In {"TabPageBg", "TabPageSs"}
+            OnModal(Sub(f As Form)
+                        Dim s As FormSetclass = CType(f, FormSetclass)
+                        s.TabControlSet.SelectedTab = If(tab = "TabPageBg", s.TabPageBg, s.TabPageSs)
+                        s.CbbNew.Text = If(tab = "TabPageBg", "图书管理员", "305")
+                        s.BtnAdd.PerformClick()
+                        s.BtnClose.PerformClick()
+                    End Sub)
+            Main.MenuItemSetClass.PerformClick()
+        Next
+        Dim plan As FormClaMsg = OpenPlan()
+        Assert.Contains("图书管理员", plan.CbXrgb.Items.Cast(Of String))
+        Assert.Contains("305", plan.CbbHouse.Items.Cast(Of String))
+        Assert.True(Cla.Saved)
+    End Sub
 End Class

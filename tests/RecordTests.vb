@@ -99,4 +99,30 @@ Public Class RecordTests
         MoveFirstRow(f.ListViewCou, f.TabControlCou, f.TabPageChg, f.ComboBoxTerm, f.CbXqC, f.ButtonChg,
                      Function() Cla.本班课程情况(0).教学学期id)
     End Sub
+
+    <Fact> Sub LogIsAddedEditedCopiedAndDeleted()
+        Main.MenuItemRz.PerformClick()
+        Dim f As FormLog = Child(Of FormLog)()
+        For Each day As Date In {#12/1/2026#, #12/2/2026#}
+            f.DtpLog.Value = day
+            f.ButtonChg.PerformClick()
+            f.TextBoxLog.Text = "班会 " & day.Day
+        Next
+        f.TextBoxLog.Text = "班会 2，大扫除"
+        Assert.Equal({"2026-12-01", "2026-12-02"}, f.ListBoxLog.Items.Cast(Of String))
+        Assert.Equal("班会 2，大扫除", Cla.本班日志(1).日志)
+        f.ListBoxLog.SetSelected(0, True)
+        f.ListBoxLog.SetSelected(1, True)
+        OnModal(Reply(DialogResult.OK))
+        f.ButtonCopy.PerformClick()
+        Assert.Equal("成功复制2个日志到剪贴板。", Shown.Last())
+        Assert.Equal("这里有2个日志" & vbCrLf & "1、日期：2026-12-01" & vbCrLf & "    日志：班会 1" & vbCrLf & "2、日期：2026-12-02" & vbCrLf & "    日志：班会 2，大扫除",
+                     Clipboard.GetText())
+        f.DtpLog.Value = #12/3/2026#
+        f.DtpLog.Value = #12/1/2026#
+        OnModal(Reply(DialogResult.OK))
+        f.ButtonDel.PerformClick()
+        Assert.Equal({"2026-12-02"}, f.ListBoxLog.Items.Cast(Of String))
+        Assert.Equal(#12/2/2026#, Cla.本班日志.Cast(Of ClassLog).Single().日志日期)
+    End Sub
 End Class

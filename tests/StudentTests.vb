@@ -107,4 +107,38 @@ Public Class StudentTests
         Assert.Equal({"学生总人数：4", "  男生人数：1", "  女生人数：2", "在学人数：4", "独生子女人数：1", "    占25%", "近视人数：0"},
                      items.Skip(2).Take(7))
     End Sub
+
+    <Fact> Sub CommentOfEachTermIsKept()
+        Dim cla As ClassClass = NewClass("一班", "甲")
+        SelectStudent(cla.各学生(0))
+        Main.MenuItemStuCom.PerformClick()
+        Dim f As FormComment = Child(Of FormComment)()
+        f.TbComment.Text = "学习认真  "
+        f.ComboBoxTerm.SelectedIndex = TempSave.本学期 - 1
+        Assert.Equal("", f.TbComment.Text)
+        f.CbbSome.SelectedIndex = 0
+        f.BtnInsert.PerformClick()
+        f.ComboBoxTerm.SelectedIndex = TempSave.本学期
+        Assert.Equal("学习认真", f.TbComment.Text)
+        Dim byTerm = cla.各学生(0).期末评语.Cast(Of ClassCommment).ToDictionary(Function(c) c.评语学期id, Function(c) c.评语)
+        Assert.Equal("学习认真", byTerm(TempSave.本学期))
+        Assert.Equal(cla.班设置.期末评语.Split("|"c)(0), byTerm(TempSave.本学期 - 1))
+        Assert.True(cla.Saved)
+    End Sub
+
+    <Fact> Sub CreditsAreAddedOnceACourseWithTheirTotal()
+        Dim cla As ClassClass = NewClass("一班", "甲")
+        SelectStudent(cla.各学生(0))
+        Main.MenuItemCredit.PerformClick()
+        Dim f As FormCredit = Child(Of FormCredit)()
+        For Each credit As String() In {({"数学", "3"}), ({"语文", "4"}), ({"数学", "2"})}
+            f.CbKcA.Text = credit(0)
+            f.CbXfA.Text = credit(1)
+            OnModal(Reply(DialogResult.OK))
+            f.ButtonAdd.PerformClick()
+        Next
+        Assert.Equal({"成功添加该学生的学分登记！", "成功添加该学生的学分登记！", "输入的所修课程已有学分登记！请输入不同课程。"}, Shown)
+        Assert.Equal({"2", "7"}, {f.TbCr0.Text, f.TbCr1.Text})
+        Assert.Equal({3, 4}, cla.各学生(0).取得学分.Cast(Of ClassCredit).Select(Function(c) c.学分))
+    End Sub
 End Class
