@@ -546,6 +546,8 @@
                 Dim bbb As Integer
                 bbb = Int(((48 * Rnd()) + 1))
                 ooo(bbb) = OpenFile.isGoodUser(ReadPwds)
+                ' Only the check decides: 打开班文件 sets OpenC to True before calling.
+                OpenC = False
                 For bbb = 0 To 49
                     OpenC = OpenC Or ooo(bbb)
                 Next
