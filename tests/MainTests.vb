@@ -4,6 +4,7 @@ Public Class MainTests
 
     <Fact> Sub StartComputesSerialNumberFromDiskIdentity()
         Assert.Equal("班级管理系统", Main.Text)
+        Assert.Equal("STAND-IN DISK 0001", ModuleReg.GetHddXh())
         Assert.Matches("^-?\d+--?\d+--?\d+$", ModuleReg.SerNum)
         Assert.Equal(ModuleReg.GetHash(), ModuleReg.SerNum)
         Assert.False(ModuleReg.CheckPwd(ModuleReg.ReadPwd().ToCharArray()))
