@@ -212,14 +212,6 @@ Public Class FormAttendance
 
     End Sub
 
-    Private Sub TabControlAtt_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControlAtt.SelectedIndexChanged
-
-        If TabControlAtt.SelectedTab Is TabPageChg AndAlso CbXqC.Items.Count = 0 Then
-            CbXqC.Items.AddRange(TermsStr)
-        End If
-
-    End Sub
-
     Private Sub CbXqC_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CbXqC.SelectedIndexChanged, DtRqC.ValueChanged, CbSdC.TextChanged, CbKqC.SelectedIndexChanged, TbBzC.TextChanged
 
         If ChgChange Then

@@ -236,15 +236,6 @@ Public Class FormAward
         End If
     End Sub
 
-    Private Sub TabControlAtt_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TabControlAtt.SelectedIndexChanged
-        If TabControlAtt.SelectedTab Is TabPageChg Then
-            ' Load fills the edit tab's term box; the Count check stops duplicate entries.
-            If CbXqC.Items.Count = 0 Then
-                CbXqC.Items.AddRange(TermsStr)
-            End If
-        End If
-    End Sub
-
     Private Sub CbXqC_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CbXqC.SelectedIndexChanged, DtRqC.ValueChanged, CbJcC.SelectedIndexChanged, TbMcC.TextChanged, CbJbC.TextChanged
         If ChgChange Then
             ButtonChg.Enabled = True

@@ -420,10 +420,7 @@ Partial Public Class FormCourse
     End Sub
 
     Private Sub TabControlCou_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControlCou.SelectedIndexChanged
-        If TabControlCou.SelectedTab Is TabPageChg Then
-            ' Load fills the term list for the edit tab; the Count check stops duplicate entries.
-            If CbXqC.Items.Count = 0 Then CbXqC.Items.AddRange(TermsStr)
-        ElseIf TabControlCou.SelectedTab Is TabPageOther Then
+        If TabControlCou.SelectedTab Is TabPageOther Then
             AddLstHelp()
             FormMain.LstHelp.SelectedIndex = 1
         End If

@@ -212,12 +212,6 @@ Public Class FormFee
             Next
         End If
     End Sub
-    Private Sub TabControlAtt_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControlAtt.SelectedIndexChanged
-        If Me.TabControlAtt.SelectedTab Is Me.TabPageChg Then
-            ' Load fills it; the Count check stops duplicate entries.
-            If Me.CbXqC.Items.Count = 0 Then Me.CbXqC.Items.AddRange(TermsStr)
-        End If
-    End Sub
     ''' <summary>
     ''' One handler for all five edit fields. It enables ButtonChg only after a user edit, when
     ''' CanChange is True.

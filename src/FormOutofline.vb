@@ -282,9 +282,7 @@ Public Class FormOutofline
     End Sub
 
     Private Sub TabControlAtt_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControlAtt.SelectedIndexChanged
-        If TabControlAtt.SelectedTab Is TabPageChg Then
-            If CbXqC.Items.Count = 0 Then CbXqC.Items.AddRange(ModuleMain.TermsStr)
-        ElseIf TabControlAtt.SelectedTab Is TabPageM Then
+        If TabControlAtt.SelectedTab Is TabPageM Then
             ' Names are loaded only on the first visit to this tab, so check marks survive later
             ' visits.
             If ClstM.Items.Count > 0 Then Exit Sub

@@ -164,12 +164,6 @@ Public Class FormRecord
         End If
     End Sub
 
-    Private Sub TabControlRec_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControlRec.SelectedIndexChanged
-        ' Load fills the term list; the Count check stops duplicate entries.
-        If TabControlRec.SelectedTab Is TabPageChg AndAlso CbXqC.Items.Count = 0 _
-          Then CbXqC.Items.AddRange(TermsStr)
-    End Sub
-
     Private ChgChange As Boolean
     ''' <summary>
     ''' One handler serves every input on the change tab.
