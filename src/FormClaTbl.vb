@@ -310,12 +310,13 @@ Partial Public Class FormClaTbl
                 ThisTbl.表格.Columns(i).Unique = False
                 ThisTbl.表格.AcceptChanges()
                 WhenChged()
+                DGrid.DataSource = Nothing
                 ThisTbl.表格.Columns.RemoveAt(i)
                 ThisTbl.表格.AcceptChanges()
                 ' This removes the style at the same index, which relies on styles matching the
                 ' table's column order.
                 ThisStyle.GridColumnStyles.RemoveAt(i)
-                Rebind()
+                DGrid.DataSource = ThisTbl.表格
                 DGrid.Update()
                 ThisStyle.AllowSorting = True
             End If
