@@ -32,14 +32,14 @@ Imports System
 	End Property
 	Public ReadOnly Property 离校方式Tostring() As String
 		Get
-			' 1 reads empty and 2 reads normal graduation. Everything else, including the
-			' default 0, reads as non-normal leaving.
+			' The items of the 离校方式 combo: 1 reads normal graduation, 2 non-normal leaving,
+			' and the default 0 or anything else reads empty.
 			If _outkind = 1 Then
-				Return ""
-			ElseIf _outkind = 2 Then
 				Return "正常毕业离校"
-			Else
+			ElseIf _outkind = 2 Then
 				Return "非正常毕业离校"
+			Else
+				Return ""
 			End If
 		End Get
 	End Property

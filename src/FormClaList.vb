@@ -427,13 +427,7 @@ Public Class FormClaList
                 For Each ThisStu In ThisClass.各学生
                     With ThisStu.离校资料
                         Dim ThisNumber As String
-                        Dim ThisIfOut As String
-                        ' A True 离校方式 is shown as "0" and False as "1".
-                        If .离校方式 Then
-                            ThisIfOut = 0 & ""
-                        Else
-                            ThisIfOut = 1 & ""
-                        End If
+                        Dim ThisIfOut As String = .离校方式Tostring
                         If ThisStu.在校情况.学号 > 0 Then
                             ThisNumber = ThisStu.在校情况.学号
                         Else

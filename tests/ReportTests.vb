@@ -29,6 +29,16 @@ Public Class ReportTests
         Assert.Equal({"2", "李四", "是", "", "165"}, list.Items(1).SubItems.Cast(Of ListViewItem.ListViewSubItem).Take(5).Select(Function(s) s.Text))
     End Sub
 
+    <Fact> Sub GraduationViewShowsHowEachStudentLeft()
+        Cla.各学生(0).离校资料.离校方式 = 1
+        Cla.各学生(1).离校资料.离校方式 = 2
+        Main.MenuItemClaList.PerformClick()
+        Dim f As FormClaList = Child(Of FormClaList)()
+        f.ComboBoxStu.SelectedIndex = 6
+        Assert.Equal("离校方式", f.ListViewClaList.Columns(2).Text)
+        Assert.Equal({"正常毕业离校", "非正常毕业离校", ""}, f.ListViewClaList.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text))
+    End Sub
+
     <Fact> Sub ClassScoreTableTotalsAndRanksTheMidTermExams()
         AddExam("数学", 80, 95, 60)
         AddExam("语文", 90, 70, 60)
