@@ -53,7 +53,8 @@ Public Class FormRtextEdit
                         Me.Aexam = aa
                     End If
                 Next
-                Me.RTbEdit.Rtf = Me.Aexam.试卷
+                ' A new exam's 试卷 is Nothing, which Mono's Rtf setter refuses; "" opens it empty.
+                Me.RTbEdit.Rtf = Me.Aexam.试卷 & ""
                 Me.CanChg = True
             Catch ex As Exception
             End Try
@@ -84,7 +85,7 @@ Public Class FormRtextEdit
                         Me.Aexercise = aa
                     End If
                 Next
-                Me.RTbEdit.Rtf = Me.Aexercise.作业内容
+                Me.RTbEdit.Rtf = Me.Aexercise.作业内容 & ""
                 Me.CanChg = True
             Catch ex As Exception
             End Try
@@ -183,18 +184,27 @@ Public Class FormRtextEdit
     Private Sub RTbEdit_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RTbEdit.TextChanged
         If Me.CanChg = True Then
             If Me.FrmKind = "考试试卷" Then
-                Me.Aexam.试卷 = Me.RTbEdit.Rtf
+                Me.Aexam.试卷 = KeptRtf(Me.RTbEdit.Rtf)
                 Me.Acourse.Changed = True
             ElseIf Me.FrmKind = "作业内容" Then
-                Me.Aexercise.作业内容 = Me.RTbEdit.Rtf
+                Me.Aexercise.作业内容 = KeptRtf(Me.RTbEdit.Rtf)
                 Me.Acourse.Changed = True
             Else
-                ThisRtext.Rtf文本 = Me.RTbEdit.Rtf
+                ThisRtext.Rtf文本 = KeptRtf(Me.RTbEdit.Rtf)
                 Call Me.WhenChged()
             End If
             Call Me.GetLines()
         End If
     End Sub
+
+    ''' <summary>
+    ''' Mono's RTF writer puts each character from U+1000 up as \' and four hex digits, which no
+    ''' RTF reader takes back, so those are kept as \uN? with N the signed 16-bit value.
+    ''' </summary>
+    Private Function KeptRtf(ByVal rtf As String) As String
+        Return System.Text.RegularExpressions.Regex.Replace(rtf, "\\'([0-9A-F]{4})", _
+            Function(m) "\u" & Convert.ToInt16(m.Groups(1).Value, 16) & "?")
+    End Function
 
     Public Sub GetLines()
         '定义文本行数变量

@@ -34,8 +34,8 @@ Public Class CourseTests
         Assert.Equal("", F.ExerciseTbYqC.Text)
     End Sub
 
-    ''' <summary>Adds an exam of 100 marks with a pass mark of 60 and opens its scores.</summary>
-    Private Sub OpenScores()
+    ''' <summary>Adds an exam of 100 marks with a pass mark of 60 and selects it.</summary>
+    Private Sub AddExam()
         OpenCourse()
         F.TabControlExam.SelectedTab = F.TabPageAddExam
         F.ExamTbMcA.Text = "第一次月考"
@@ -44,6 +44,20 @@ Public Class CourseTests
         OnModal(Reply(DialogResult.OK))
         F.ExamBtnAdd.PerformClick()
         F.ListViewExam.Items(0).Selected = True
+    End Sub
+
+    <Fact> Sub PaperOfANewExamKeepsItsChinese()
+        AddExam()
+        F.ButtonPaper.PerformClick()
+        Application.OpenForms.OfType(Of FormRtextEdit)().Single().RTbEdit.Text = "第一题：解方程"
+        Using box As New RichTextBox()
+            box.Rtf = Cla.本班课程情况(0).本课程的各次考试(0).试卷
+            Assert.Equal("第一题：解方程", box.Text.TrimEnd())
+        End Using
+    End Sub
+
+    Private Sub OpenScores()
+        AddExam()
         F.ButtonScore.PerformClick()
     End Sub
 

@@ -41,6 +41,16 @@ Public Class TextTableTests
         End Using
     End Sub
 
+    <Fact> Sub ChineseOfATextComesBackInTheEditor()
+        Dim ed As FormRtextEdit = NewItemUnderAllTerms(Of FormRtextEdit)(Main.MenuItemRtext, "班规")
+        ed.RTbEdit.Text = "班规第一条：按时到校"
+        ed.Close()
+        Dim list As FormRtextLst = Child(Of FormRtextLst)()
+        list.ListViewRtext.Items(0).Selected = True
+        list.ButtonEdit.PerformClick()
+        Assert.Equal("班规第一条：按时到校", Application.OpenForms.OfType(Of FormRtextEdit)().Single().RTbEdit.Text.TrimEnd())
+    End Sub
+
     <Fact> Sub TableColumnsShowAtOnceAndExport()
         Dim tb As FormClaTbl = NewItemUnderAllTerms(Of FormClaTbl)(Main.MenuItemGrid, "座次表")
         Assert.Equal(TempSave.本学期, tb.CbbTerm.SelectedIndex)
