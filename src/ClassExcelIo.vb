@@ -49,6 +49,7 @@ Public Class ClassExcelIO
             ' is not saved here.
             xlapp.Visible = True
         Catch ex As Exception
+            xlapp.Quit()
             MessageBox.Show(ex.Message)
         End Try
         ' This only drops the local references; the Excel window stays open.
@@ -64,6 +65,7 @@ Public Class ClassExcelIO
     ''' </summary>
     Public Function PasteTable(ByVal ToTable As DataTable, ByVal colB As Integer, ByVal rowB As Integer) As Boolean
         Dim col, row, n, m As Integer
+        Dim inQuote As Boolean
         Dim str As Integer
         Dim strTemp As String
         Dim i As Integer
@@ -78,8 +80,9 @@ Public Class ClassExcelIO
                 Try
                     Dim ms As System.IO.MemoryStream = iData.GetData(DataFormats.CommaSeparatedValue)
                     Dim bytes() As Byte = ms.ToArray()
-                    ' A comma (44) ends a field, and CR (13) followed by LF (10) ends a row.
-                    ' Any other byte is added to the current field.
+                    ' A comma (44) outside quotes (34) ends a field, and CR (13) followed by
+                    ' LF (10) ends a row. In quotes, a doubled quote stands for one. Other bytes
+                    ' are decoded in runs, so characters of more than one byte stay whole.
                     str = bytes.Length
                     n = colB
                     m = rowB
@@ -87,7 +90,7 @@ Public Class ClassExcelIO
                     ' which throws and ends in the Catch with False. Looping only while i <=
                     ' Length - 2 keeps bytes(i + 1) in the CR-LF tests inside the array.
                     Do
-                        If bytes(i) = 44 Then
+                        If bytes(i) = 44 And Not inQuote Then
                             ToTable.Rows(m)(n) = strTemp
                             strTemp = ""
                             n += 1
@@ -99,10 +102,9 @@ Public Class ClassExcelIO
                                 Do
                                     If bytes(i) = 13 And bytes(i + 1) = 10 Then
                                         m += 1
-                                        ' Exit Function returns False, the Boolean default,
-                                        ' once the last table row is filled before the data
-                                        ' ends.
-                                        If m = row Then Exit Function
+                                        ' Once the last table row is filled, the result is
+                                        ' False only if data is left over.
+                                        If m = row Then Return i + 2 > str - 2
                                         n = colB
                                         i += 2
                                         Exit Do
@@ -114,12 +116,24 @@ Public Class ClassExcelIO
                             ToTable.Rows(m)(n) = strTemp
                             strTemp = ""
                             m = m + 1
-                            If m = row Then Exit Function
+                            If m = row Then Return i + 2 > str - 2
                             n = colB
                             i += 2
+                        ElseIf bytes(i) = 34 Then
+                            If inQuote AndAlso bytes(i + 1) = 34 Then
+                                strTemp = strTemp + Chr(34)
+                                i += 2
+                            Else
+                                inQuote = Not inQuote
+                                i += 1
+                            End If
                         Else
-                            strTemp = strTemp + Chr(bytes(i))
-                            i += 1
+                            Dim k As Integer = i
+                            Do While k <= str - 2 AndAlso bytes(k) <> 34 AndAlso Not (bytes(k) = 13 AndAlso bytes(k + 1) = 10) AndAlso (inQuote OrElse bytes(k) <> 44)
+                                k += 1
+                            Loop
+                            strTemp = strTemp + System.Text.Encoding.Default.GetString(bytes, i, k - i)
+                            i = k
                         End If
                     Loop While i <= str - 2
                     Return True
@@ -145,6 +159,7 @@ Public Class ClassExcelIO
     ''' </summary>
     Public Function PasteGrid(ByVal grid As DataGrid) As Boolean
         Dim col, row, n, m, n0, m0 As Integer
+        Dim inQuote As Boolean
         Dim str As Integer
         Dim strTemp As String
         Dim i As Integer
@@ -175,7 +190,7 @@ Public Class ClassExcelIO
                     grid.SuspendLayout() 'grid停止重绘
                     Do
                         '逐Byte读取出来，把值复制到grid中的单元格
-                        If bytes(i) = 44 Then
+                        If bytes(i) = 44 And Not inQuote Then
                             Try
                                 ' A value the cell refuses is skipped silently. That cell
                                 ' keeps its old value and the paste goes on.
@@ -196,7 +211,7 @@ Public Class ClassExcelIO
                                             ' This exit leaves before the ResumeLayout after the
                                             ' loop, so layout is resumed here.
                                             grid.ResumeLayout()
-                                            Exit Function
+                                            Return i + 2 > str - 2
                                         End If
                                         n0 = m
                                         i += 2
@@ -214,13 +229,25 @@ Public Class ClassExcelIO
                             m0 = m0 + 1
                             If m0 = row Then
                                 grid.ResumeLayout()
-                                Exit Function
+                                Return i + 2 > str - 2
                             End If
                             n0 = m
                             i += 2
+                        ElseIf bytes(i) = 34 Then
+                            If inQuote AndAlso bytes(i + 1) = 34 Then
+                                strTemp = strTemp + Chr(34)
+                                i += 2
+                            Else
+                                inQuote = Not inQuote
+                                i += 1
+                            End If
                         Else
-                            strTemp = strTemp + Chr(bytes(i))
-                            i += 1
+                            Dim k As Integer = i
+                            Do While k <= str - 2 AndAlso bytes(k) <> 34 AndAlso Not (bytes(k) = 13 AndAlso bytes(k + 1) = 10) AndAlso (inQuote OrElse bytes(k) <> 44)
+                                k += 1
+                            Loop
+                            strTemp = strTemp + System.Text.Encoding.Default.GetString(bytes, i, k - i)
+                            i = k
                         End If
                     Loop While i <= str - 2
                     grid.ResumeLayout()

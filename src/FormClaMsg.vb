@@ -651,6 +651,7 @@ Public Class FormClaMsg
             ' Excel is shown only after every cell has been written.
             xlApp.Visible = True
         Catch ex As Exception
+            xlApp.Quit()
             MessageBox.Show(ex.Message)
         End Try
 

@@ -1196,6 +1196,7 @@ Handles MenuItemAbout.Click
                         CType(objExcel, Excel._Application).Visible = True
                     End If
                 Catch ex As Exception
+                    objExcel.Quit()
                     MessageBox.Show(ex.Message)
                 End Try
                 objExcel = Nothing 'Release all used objects in memory

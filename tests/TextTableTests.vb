@@ -80,5 +80,9 @@ Public Class TextTableTests
         Assert.Equal(String.Join(vbTab, table.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)), rows(0))
         Assert.Equal("备注" & vbTab & tb.MenuItemint.Text & vbTab & tb.MenuItemcheck.Text & vbTab & "学号" & vbTab & "姓名", rows(0))
         Assert.Equal(vbTab & vbTab & vbTab & vbTab & "李四", rows(2))
+        Clipboard.SetData(DataFormats.CommaSeparatedValue, New IO.MemoryStream(Text.Encoding.Default.GetBytes("""甲,乙""" & vbCrLf & "丙" & vbCrLf)))
+        tb.DGrid.CurrentCell = New DataGridCell(0, 0)
+        tb.ButtonPaste.PerformClick()
+        Assert.Equal({"甲,乙", "丙"}, table.Rows.Cast(Of DataRow).Select(Function(r) r("备注")))
     End Sub
 End Class

@@ -30,6 +30,11 @@ Namespace Excel
                 Next
             End Set
         End Property
+
+        ''' <summary>Closes every workbook without writing it.</summary>
+        Public Sub Quit()
+            _workbooks.Items.Clear()
+        End Sub
     End Class
 
     Public Class Application : Inherits _Application
