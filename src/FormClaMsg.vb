@@ -243,6 +243,9 @@ Public Class FormClaMsg
     Public Sub AddBox(ByVal Pmax As Integer, ByVal Lmax As Integer)
         Dim MyTxbXw As System.Windows.Forms.TextBox
 
+        For I As Integer = Me.PanelSeats.Controls.Count - 1 To 0 Step -1
+            Me.PanelSeats.Controls(I).Dispose()
+        Next
         Me.PanelSeats.Controls.Clear()
         Me.PanelSeats.SuspendLayout()
 
@@ -326,13 +329,16 @@ Public Class FormClaMsg
         ' 得到被拖放的文本
         str = e.Data.GetData(DataFormats.Text).ToString
         Dim mTextBoxS As TextBox
+        Dim mFound As Boolean = False
         ' The source seat is found by its text, which is only unique while names are shown.
         ' That is why dragging is started only in that mode.
         For Each mTextBoxS In Me.PanelSeats.Controls
             If mTextBoxS.Text = str Then
+                mFound = True
                 Exit For
             End If
         Next
+        If Not mFound OrElse IsNothing(Me.ThisClass.GetStuFromName(str)) Then Exit Sub
 
         Dim myBackColor As Color
         Dim mSrr(1) As String
@@ -994,7 +1000,9 @@ Public Class FormClaMsg
                     ' matching name is updated.
                     bStu.在校情况.住宿房 = Me.CbbHouse.Text.Trim
                     Me.ThisClass.Saved = True
-                    Me.ListViewBed.SelectedItems(0).SubItems(3).Text = bStu.在校情况.住宿房
+                    If Me.ListViewBed.SelectedItems.Count > 0 Then
+                        Me.ListViewBed.SelectedItems(0).SubItems(3).Text = bStu.在校情况.住宿房
+                    End If
                     Me.DisTjBed()
                     Exit Sub
                 End If
@@ -1013,7 +1021,8 @@ Public Class FormClaMsg
                     ' The index equals the bed number because of the blank at index 0.
                     bStu.在校情况.住宿床号 = Me.CbbBed.SelectedIndex
                     Me.ThisClass.Saved = True
-                    If bStu.在校情况.住宿床号 > 0 Then
+                    If Me.ListViewBed.SelectedItems.Count = 0 Then
+                    ElseIf bStu.在校情况.住宿床号 > 0 Then
                         Me.ListViewBed.SelectedItems(0).SubItems(4).Text = CStr(bStu.在校情况.住宿床号)
                     Else
                         Me.ListViewBed.SelectedItems(0).SubItems(4).Text = ""

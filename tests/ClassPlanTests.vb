@@ -89,6 +89,9 @@ Public Class ClassPlanTests
         Next
         Assert.Equal("101", Cla.各学生(0).在校情况.住宿房)
         Assert.Equal("101", Cla.各学生(1).在校情况.住宿房)
+        f.ListViewBed.SelectedItems.Clear()
+        f.CbbHouse.SelectedIndex = 2
+        Assert.Equal("102", Cla.各学生(1).在校情况.住宿房)
     End Sub
 
     <Fact> Sub DutiesShowEachTimeTheStudentIsChosen()
