@@ -7,9 +7,9 @@ Imports System.Data.OleDb
 Public Class FormClaScore
     Private ThisClass As ClassClass
     ''' <summary>
-    ''' Keyed by "课程名称,考试名称" and holding the ClassExam. Each LtbSelExam item is "简称_" plus that key,
-    ''' and the display, delete and lookup code recover the key as the second "_"-separated piece,
-    ''' so both formats must change together.
+    ''' Keyed by "课程名称,考试名称,教学学期id" and holding the ClassExam. Each LtbSelExam item is "简称_" plus that key,
+    ''' and the display and delete code recover the key as the longest SelHash key that ends the item
+    ''' after a "_", so both formats must change together.
     ''' </summary>
     Private SelHash As New Hashtable
     Private SelCourse As ClassCourse
@@ -90,7 +90,7 @@ Public Class FormClaScore
                     If Exam.考试类型 = strQ Then
                         Try
                             Dim CourseName As String = Course.课程名称, ExamName As String = Exam.考试名称
-                            Dim ValuE As String = CourseName & "," & ExamName
+                            Dim ValuE As String = CourseName & "," & ExamName & "," & Course.教学学期id
                             Dim Exam1 As ClassExam = Exam
                             Dim JCName As String = InputBox(ValuE, "请输入本次考试的用以显示的简称", ExamName).Trim
                             ' Exit For leaves only the current course's exam loop, so the prompts
@@ -131,7 +131,7 @@ Public Class FormClaScore
         ' SelCourse and SelExam were set by the earlier course and exam selections.
         If LtbExam.SelectedIndex > -1 Then
             Dim CourseName As String = SelCourse.课程名称, ExamName As String = SelExam.考试名称
-            Dim ValuE As String = CourseName & "," & ExamName
+            Dim ValuE As String = CourseName & "," & ExamName & "," & SelCourse.教学学期id
             Dim Exam As ClassExam = SelExam
             Dim JCName As String = InputBox(ValuE, "请输入本次考试的用以显示的简称", ExamName).Trim
             If JCName = "" Then MessageBox.Show("没有输入简称，无法加入查看！") : Exit Sub
@@ -185,9 +185,8 @@ Public Class FormClaScore
             Dim Exams(n - 1) As ClassExam
             For i = 0 To n - 1
                 examText = LtbSelExam.Items(i)
-                Dim names() As String = examText.Split("_")
-                n1 = names(0).Trim
-                c1 = names(1)
+                c1 = KeyOfItem(examText)
+                n1 = examText.Substring(0, examText.Length - c1.Length - 1).Trim
                 LtVScore.Columns.Add(New ColumnHeader)
                 LtVScore.Columns(LtVScore.Columns.Count - 1).Text = n1
                 Exams(i) = SelHash.Item(c1)
@@ -251,9 +250,8 @@ Public Class FormClaScore
             Dim Exams(n - 1) As ClassExam
             For i = 0 To n - 1
                 examText = LtbSelExam.Items(i)
-                Dim names() As String = examText.Split("_")
-                n1 = names(0).Trim
-                c1 = names(1)
+                c1 = KeyOfItem(examText)
+                n1 = examText.Substring(0, examText.Length - c1.Length - 1).Trim
                 LtVScore.Columns.Add(New ColumnHeader)
                 LtVScore.Columns(LtVScore.Columns.Count - 1).Text = n1
                 Exams(i) = SelHash.Item(c1)
@@ -339,9 +337,8 @@ Public Class FormClaScore
             Dim Exams(n - 1) As ClassExam
             For i = 0 To n - 1
                 examText = LtbSelExam.Items(i)
-                Dim names() As String = examText.Split("_")
-                n1 = names(0).Trim
-                c1 = names(1)
+                c1 = KeyOfItem(examText)
+                n1 = examText.Substring(0, examText.Length - c1.Length - 1).Trim
                 LtVScore.Columns.Add(New ColumnHeader)
                 LtVScore.Columns(LtVScore.Columns.Count - 1).Text = n1
                 Exams(i) = SelHash.Item(c1)
@@ -431,12 +428,19 @@ Public Class FormClaScore
 #End Region
 
 #Region "上移、下移、删除"
+    Private Function KeyOfItem(ByVal item As String) As String
+        Dim found As String = ""
+        For Each k As String In SelHash.Keys
+            If item.EndsWith("_" & k) AndAlso k.Length > found.Length Then found = k
+        Next
+        Return found
+    End Function
+
     Private Sub BtnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDel.Click
         If LtbSelExam.SelectedIndex > -1 Then
             Dim i As String = LtbSelExam.SelectedItem
             LtbSelExam.Items.RemoveAt(LtbSelExam.SelectedIndex)
-            Dim ValuE As String() = i.Split("_")
-            Dim key As String = ValuE(1)
+            Dim key As String = KeyOfItem(i)
             ' Removing the key lets the same exam be added again later.
             SelHash.Remove(key)
         End If

@@ -57,6 +57,14 @@ Public Class ReportTests
         Dim rows As String() = IO.File.ReadAllLines(IO.Path.Combine(IO.Path.GetTempPath(), "Sheet1.txt"))
         Assert.Equal({"学号", "姓名", "数", "语", "总分", "名次"}, rows(0).Split(CChar(vbTab)))
         Assert.Equal({"", "王五", "60", "60", "120", "3"}, rows(3).Split(CChar(vbTab)))
+        AddExam("数学", 50, 60, 70)
+        Cla.本班课程情况(2).教学学期id = TempSave.本学期 - 1
+        f.ComboBoxTerm.SelectedIndex = TempSave.本学期 - 1
+        OnModal(Type("上_数"), Reply(DialogResult.OK))
+        f.CbbCourse.SelectedItem = "所有课程的期中考试"
+        f.BtnDisScore.PerformClick()
+        Assert.Equal({"数", "语", "上_数", "总分"}, f.LtVScore.Columns.Cast(Of ColumnHeader).Skip(2).Take(4).Select(Function(c) c.Text))
+        Assert.Equal("220", f.LtVScore.Items(0).SubItems(5).Text)
     End Sub
 
     <Fact> Sub StudentsScoresOfTheCurrentTermAreListed()
