@@ -388,6 +388,7 @@ Partial Public Class FormClaTbl
                 Next
                 If found Then Exit For
             Next
+            If Not found Then Exit Sub
             ' Existing rows are overwritten in order and extra students get new rows. With 30 rows
             ' and 32 students, rows 0 to 29 are filled and 2 are added. Surplus rows keep the new
             ' columns empty.

@@ -85,4 +85,19 @@ Public Class TextTableTests
         tb.ButtonPaste.PerformClick()
         Assert.Equal({"甲,乙", "丙"}, table.Rows.Cast(Of DataRow).Select(Function(r) r("备注")))
     End Sub
+
+    <Fact> Sub DeletedTableTakesNoStudents()
+        Dim tb As FormClaTbl = NewItemUnderAllTerms(Of FormClaTbl)(Main.MenuItemGrid, "座次表")
+        Dim table As DataTable = Cla.本班表格资料(0).表格
+        Dim list As FormRtextLst = Child(Of FormRtextLst)()
+        list.ListViewRtext.Items(0).Selected = True
+        OnModal(Reply(DialogResult.Yes))
+        list.BtnDelGrid.PerformClick()
+        Assert.Empty(Cla.本班表格资料)
+        NewClass("二班", "王五")
+        OnModal(Reply(DialogResult.OK), Reply(DialogResult.OK))
+        tb.MenuItemNumStu.PerformClick()
+        Assert.Equal("相关联的班已不存在（可能已关闭）！请关闭本窗口。", Shown.Last())
+        Assert.Empty(table.Select("姓名 IS NOT NULL"))
+    End Sub
 End Class
