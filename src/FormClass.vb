@@ -209,6 +209,7 @@ Public Class FormClass
         Dim myform As New FormOpenPwd
         myform.Text = "密码保护"
         myform.ShowDialog()
+        myform.Dispose()
     End Sub
 
     Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.Click
