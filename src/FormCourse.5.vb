@@ -551,7 +551,21 @@ Partial Public Class FormCourse
                     ' and 教学学期id, so it appears under its original term. A same-named course with
                     ' a different ID is still added.
                     If HaveCouOth(tmpCou) = False Then
-                        Thisclass.本班课程情况.Add(tmpCou)
+                        Dim newCou As New ClassCourse
+                        With newCou
+                            .上课班别id = Thisclass.班别ID
+                            .教学学期id = tmpCou.教学学期id
+                            .课程ID = tmpCou.课程ID
+                            .学科 = tmpCou.学科
+                            .课程名称 = tmpCou.课程名称
+                            .必修或选修 = tmpCou.必修或选修
+                            .主要或辅助 = tmpCou.主要或辅助
+                            .任课教师 = tmpCou.任课教师
+                            .课代表 = tmpCou.课代表
+                            .课程简称 = tmpCou.课程简称
+                            .课程说明 = tmpCou.课程说明
+                        End With
+                        Thisclass.本班课程情况.Add(newCou)
                         Thisclass.Saved = True
                         MessageBox.Show("成功复制 " & tmpCou.课程名称 & " 到本班。")
                         boolchg = True
