@@ -545,7 +545,7 @@ Partial Public Class FormCourse
         If Not IsNothing(SelExam) Then
             Dim newframe As FormRtextEdit, AimFrm As FormRtextEdit
             For Each AimFrm In RtFrmArrst
-                If AimFrm.Tag Is SelExam Then
+                If AimFrm.Name = "考试试卷|" & SelExam.考试ID.ToString Then
                     AimFrm.Focus()
                     Exit Sub
                 End If

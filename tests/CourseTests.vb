@@ -49,6 +49,7 @@ Public Class CourseTests
     <Fact> Sub PaperOfANewExamKeepsItsChinese()
         AddExam()
         F.ButtonPaper.PerformClick()
+        F.ButtonPaper.PerformClick()
         Application.OpenForms.OfType(Of FormRtextEdit)().Single().RTbEdit.Text = "第一题：解方程"
         Using box As New RichTextBox()
             box.Rtf = Cla.本班课程情况(0).本课程的各次考试(0).试卷
