@@ -59,7 +59,7 @@ Partial Public Class FormCourse
         If Not IsNothing(SelExercise) Then
             Dim RtF As FormRtextEdit
             For Each RtF In RtFrmArrst
-                If RtF.Tag Is SelExercise Then
+                If RtF.Name = "作业内容|" & SelExercise.作业ID.ToString Then
                     RtF.Focus()
                     Exit Sub
                 End If
@@ -544,7 +544,7 @@ Partial Public Class FormCourse
                     Dim Xh As String = StrwAs.Substring(0, Position).Trim
                     Dim Cj As String = StrwAs.Substring(Position).Trim
                     If IsNumeric(Xh) And IsNumeric(Cj) Then
-                        If CDbl(Cj) < 0 Then Exit For
+                        If CDbl(Cj) < 0 Then Continue For
                         For Each CsTu As ClassStudent In Thisclass.各学生
                             If CsTu.在校情况.学号 = CDbl(Xh) Then
                                 Dim FiNdScore As Boolean = False

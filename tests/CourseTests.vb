@@ -84,6 +84,10 @@ Public Class CourseTests
             Function(st) Cla.本班考试成绩.Cast(Of ClassScore).Single(Function(c) c.学生id = st.学生ID).考试成绩))
         Assert.Equal({"85", "70", "55"}, F.ListViewScore.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(3).Text))
         Assert.True(Cla.本班课程情况(0).Changed)
+        F.TextBoxInput.Text = "2 -1" & vbCrLf & "2 72"
+        OnModal(Reply(DialogResult.OK))
+        F.ButtonAddLot.PerformClick()
+        Assert.Equal(72.0F, Cla.本班考试成绩.Cast(Of ClassScore).Single(Function(c) c.学生id = Cla.各学生(1).学生ID).考试成绩)
     End Sub
 
     <Fact> Sub StatisticsFollowTheEnteredScores()
