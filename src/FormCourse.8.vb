@@ -222,6 +222,7 @@ Partial Public Class FormCourse
             ' TJi is the last bin index. A total of 100 and a width of 10 give TJi = 9, which
             ' makes ten bins starting at 90, 80, ..., 0.
             Dim TJi As Integer = SelExam.试卷总分 \ TJj - 1
+            If TJi < 0 Then TJi = 0
             Dim TJ(TJi) As Integer
             Dim ZJ(TJi) As Single
             Dim tZ As Single = SelExam.试卷总分
@@ -248,7 +249,7 @@ Partial Public Class FormCourse
             Dim tHeight As Single = PicFb.Height - 40
             ' There is a 20-pixel margin on each side. The TJi + 1 bin points are spread over TJi
             ' gaps, so the last point reaches the right margin.
-            Dim iWidth As Integer = CInt(tWidth / TJi)
+            Dim iWidth As Integer = CInt(tWidth / Math.Max(TJi, 1))
             ' This is pixels per student, so a bin holding every score reaches the top margin.
             Dim iHeight As Integer = CInt(tHeight / SelExamScores.Count)
             Dim xFont As Font = Me.Font
@@ -256,7 +257,7 @@ Partial Public Class FormCourse
             Dim bB As SolidBrush = New SolidBrush(Color.Black)
             g.DrawString(tZ, xFont, bB, 0, tHeight + 20)
             Dim ptSE As New System.Drawing.Point
-            Dim pt2 As New System.Drawing.Point
+            Dim pt2 As New System.Drawing.Point(20, CInt(tHeight - iHeight * TJ(0) + 20))
             For i As Integer = 0 To TJi - 1
                 ptSE.X = iWidth * i + 20
                 ptSE.Y = tHeight - iHeight * TJ(i) + 20
@@ -270,6 +271,10 @@ Partial Public Class FormCourse
             Next
             g.DrawString(ZJ(TJi), xFont, bB, tWidth + 25, tHeight + 20)
             g.DrawString(TJ(TJi), xFont, bR, pt2.X - 5, pt2.Y - 15)
+            bR.Dispose()
+            bB.Dispose()
+            p.Dispose()
+            g.Dispose()
         Else
             MessageBox.Show("请输入考试的试卷总分（大于0）！")
         End If

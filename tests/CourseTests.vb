@@ -114,5 +114,8 @@ Public Class CourseTests
         F.ComboBoxFb.Text = "10"
         F.ButtonFb.PerformClick()
         Assert.Equal("3", F.LabelZ.Text)
+        Cla.本班课程情况(0).本课程的各次考试(0).试卷总分 = 20
+        F.ComboBoxFb.Text = "25"
+        F.ButtonFb.PerformClick()
     End Sub
 End Class
