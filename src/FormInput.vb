@@ -151,7 +151,7 @@ Public Class FormInput
                                 If i > -1 Then
                                     strName = strOneLine.Substring(0, i).Trim
                                     strXh = strOneLine.Substring(i).Trim
-                                    If IsNumeric(strXh) AndAlso CDbl(strXh) > 0 Then
+                                    If IsNumeric(strXh) AndAlso CDbl(strXh) > 0 AndAlso Math.Round(CDbl(strXh)) <= Integer.MaxValue Then
                                         mFind = False
                                         ' A number already held by any student in the class,
                                         ' including the named student, skips the line. The check
@@ -173,8 +173,8 @@ Public Class FormInput
                                                 If ClasStu.基本情况.姓名 = strName Then
                                                     ' CInt rounds to an Integer. A value such as 12.5 is
                                                     ' compared as 12.5 in the duplicate check but stored
-                                                    ' as 12. A value beyond the Integer range makes CInt
-                                                    ' throw an OverflowException.
+                                                    ' as 12. A value beyond the Integer range is skipped
+                                                    ' by the check above.
                                                     ClasStu.在校情况.学号 = CInt(strXh)
                                                     ' icoun counts writes, not distinct students: two
                                                     ' lines for one name are both counted.

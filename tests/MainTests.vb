@@ -215,7 +215,7 @@ Public Class MainTests
     <Fact> Sub StudentDataColumnsLandOnTheRightStudents()
         Dim cla As ClassClass = NewClass("一班", "张三", "李四", "王五")
         Dim input As New Dictionary(Of Integer, String) From {
-            {0, "张三 7" & vbLf & "李四 8" & vbLf & "王五 7"},
+            {0, "王五 123456789012" & vbLf & "张三 7" & vbLf & "李四 8" & vbLf & "王五 7"},
             {3, "张三 男" & vbLf & "李四 女" & vbLf & "王五 未知"},
             {4, "李四 2010-5-6" & vbLf & "王五 明天"}}
         For Each item As KeyValuePair(Of Integer, String) In input
