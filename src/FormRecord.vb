@@ -216,6 +216,7 @@ Public Class FormRecord
                 TbDxC.Text = ""
                 TbJlC.Text = ""
                 SelRec = Nothing
+                ChgChange = False
                 ButtonChg.Enabled = False
                 Dim tip As Integer = ComboBoxTerm.SelectedIndex
                 ComboBoxTerm.SelectedIndex = -1 '为了刷新listview

@@ -86,6 +86,10 @@ Public Class RecordTests
         f.ButtonAdd.PerformClick()
         MoveFirstRow(f.ListViewRec, f.TabControlRec, f.TabPageChg, f.ComboBoxTerm, f.CbXqC, f.ButtonChg,
                      Function() Cla.工作记录(0).记录学期id)
+        OnModal(Reply(DialogResult.Yes), Reply(DialogResult.OK))
+        f.ButtonDel.PerformClick()
+        f.TbJlC.Text = "电访"
+        Assert.False(f.ButtonChg.Enabled)
     End Sub
 
     <Fact> Sub Course()
