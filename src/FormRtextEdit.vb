@@ -220,8 +220,9 @@ Public Class FormRtextEdit
 
     Private Sub ButtonZt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonZt.Click
         With Me.FontDialog1
-            .ShowDialog()
-            Me.RTbEdit.SelectionFont = .Font
+            If .ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
+            ' A copy: Mono's dialog disposes the font it holds as soon as another one is picked.
+            Me.RTbEdit.SelectionFont = New Font(.Font, .Font.Style)
             '使文本框重获焦点
             Me.RTbEdit.Focus()
         End With
@@ -232,7 +233,7 @@ Public Class FormRtextEdit
 
     Private Sub ButtonYs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonYs.Click
         With Me.ColorDialog1
-            .ShowDialog()
+            If .ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
             Me.RTbEdit.SelectionColor = .Color
             '使文本框重获焦点
             Me.RTbEdit.Focus()

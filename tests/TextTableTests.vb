@@ -23,11 +23,11 @@ Public Class TextTableTests
         ed.RTbEdit.Text = "On time"
         ed.RTbEdit.SelectAll()
         ed.FontDialog1.Font = New Font(ed.RTbEdit.Font, FontStyle.Bold)
-        OnModal(Reply(DialogResult.Cancel))
+        OnModal(Reply(DialogResult.OK))
         ed.ButtonZt.PerformClick()
         ed.RTbEdit.SelectAll()
         ed.ColorDialog1.Color = Color.Red
-        OnModal(Reply(DialogResult.Cancel))
+        OnModal(Reply(DialogResult.OK))
         ed.ButtonYs.PerformClick()
         ed.Close()
         Dim path As String = IO.Path.GetTempFileName()
