@@ -98,7 +98,7 @@ aa:     Next
         od.Filter = "图片文件 (*.JPG;*.GIF)|*.JPG;*.GIF;*.jpg;*.gif"
         Dim DR As DialogResult = od.ShowDialog
         If DR = DialogResult.OK Then
-            PtBStu.Image = New Bitmap(od.FileName)
+            PtBStu.Image = New Bitmap(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(od.FileName)))
             ' The picture box and the student share one Image object.
             ThisStu.基本情况.相片 = PtBStu.Image        '相片
             ThisStu.所在班.Saved = True     '重设为文件已变更。
