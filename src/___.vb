@@ -330,7 +330,7 @@
     End Property
     Public ReadOnly Property 哪届() As String
         Get
-            Dim Z As String = _endyear.ToString()
+            Dim Z As String = CStr(_endyear + 2000)
             If Z.Length <> 4 Then
                 MessageBox.Show("请输入适当的班解散年份！")
                 Exit Property
