@@ -1,7 +1,0 @@
-Partial Public Class FormCourse
-    Inherits System.Windows.Forms.Form
-
-#Region " Windows 窗体设计器生成的代码 "
-
-#End Region
-End Class

@@ -1,4 +1,0 @@
-Partial Public Class FormStuMsg
-    Inherits System.Windows.Forms.Form
-
-End Class
