@@ -80,9 +80,8 @@ Public Class ClassExcelIO
                 Try
                     Dim ms As System.IO.MemoryStream = iData.GetData(DataFormats.CommaSeparatedValue)
                     Dim bytes() As Byte = ms.ToArray()
-                    ' A comma (44) outside quotes (34) ends a field, and CR (13) followed by
-                    ' LF (10) ends a row. In quotes, a doubled quote stands for one. Other bytes
-                    ' are decoded in runs, so characters of more than one byte stay whole.
+                    ' A comma (44) outside quotes ends a field, and CR (13) followed by LF (10)
+                    ' ends a row. ReadText takes everything else.
                     str = bytes.Length
                     n = colB
                     m = rowB
@@ -119,21 +118,8 @@ Public Class ClassExcelIO
                             If m = row Then Return i + 2 > str - 2
                             n = colB
                             i += 2
-                        ElseIf bytes(i) = 34 Then
-                            If inQuote AndAlso bytes(i + 1) = 34 Then
-                                strTemp = strTemp + Chr(34)
-                                i += 2
-                            Else
-                                inQuote = Not inQuote
-                                i += 1
-                            End If
                         Else
-                            Dim k As Integer = i
-                            Do While k <= str - 2 AndAlso bytes(k) <> 34 AndAlso Not (bytes(k) = 13 AndAlso bytes(k + 1) = 10) AndAlso (inQuote OrElse bytes(k) <> 44)
-                                k += 1
-                            Loop
-                            strTemp = strTemp + System.Text.Encoding.Default.GetString(bytes, i, k - i)
-                            i = k
+                            strTemp = strTemp + ReadText(bytes, i, inQuote)
                         End If
                     Loop While i <= str - 2
                     Return True
@@ -233,21 +219,8 @@ Public Class ClassExcelIO
                             End If
                             n0 = m
                             i += 2
-                        ElseIf bytes(i) = 34 Then
-                            If inQuote AndAlso bytes(i + 1) = 34 Then
-                                strTemp = strTemp + Chr(34)
-                                i += 2
-                            Else
-                                inQuote = Not inQuote
-                                i += 1
-                            End If
                         Else
-                            Dim k As Integer = i
-                            Do While k <= str - 2 AndAlso bytes(k) <> 34 AndAlso Not (bytes(k) = 13 AndAlso bytes(k + 1) = 10) AndAlso (inQuote OrElse bytes(k) <> 44)
-                                k += 1
-                            Loop
-                            strTemp = strTemp + System.Text.Encoding.Default.GetString(bytes, i, k - i)
-                            i = k
+                            strTemp = strTemp + ReadText(bytes, i, inQuote)
                         End If
                     Loop While i <= str - 2
                     grid.ResumeLayout()
@@ -266,6 +239,30 @@ Public Class ClassExcelIO
             MessageBox.Show("粘贴起始位置们于表格中之外，无法进行粘贴！")
             Return False
         End If
+    End Function
+
+    ''' <summary>
+    ''' Reads the text at bytes(i) for PasteTable and PasteGrid and moves i past it. A quote (34)
+    ''' turns quoting on or off, and a doubled quote inside quotes stands for one. Other bytes are
+    ''' decoded in runs up to the next quote, row end or unquoted comma, so characters of more
+    ''' than one byte stay whole.
+    ''' </summary>
+    Private Shared Function ReadText(ByVal bytes() As Byte, ByRef i As Integer, ByRef inQuote As Boolean) As String
+        If bytes(i) = 34 Then
+            If inQuote AndAlso bytes(i + 1) = 34 Then
+                i += 2
+                Return Chr(34)
+            End If
+            inQuote = Not inQuote
+            i += 1
+            Return ""
+        End If
+        Dim k As Integer = i
+        Do While k <= bytes.Length - 2 AndAlso bytes(k) <> 34 AndAlso Not (bytes(k) = 13 AndAlso bytes(k + 1) = 10) AndAlso (inQuote OrElse bytes(k) <> 44)
+            k += 1
+        Loop
+        ReadText = System.Text.Encoding.Default.GetString(bytes, i, k - i)
+        i = k
     End Function
 
 End Class
