@@ -530,6 +530,7 @@
     Public Function OpenFile(ByVal Fstr As String) As ClassClass
         Dim fs As System.IO.FileStream
         Dim B As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+        B.Binder = New ClassFileBinder
         Try
             fs = New IO.FileStream(Fstr, IO.FileMode.Open)
             OpenFile = B.Deserialize(fs)
@@ -671,6 +672,19 @@
         Next
 
     End Function
+#Region "序列化限制"
+    '只允许班文件所用的类型被还原：本程序的类型，和下面几个框架类型
+    Friend Class ClassFileBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+        Private Shared ReadOnly Allowed() As Type = {GetType(ArrayList), GetType(Guid), GetType(Version), GetType(DataSet), GetType(DataTable), GetType(Bitmap)}
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            Dim T As Type = GetType(ClassClass).Assembly.GetType(typeName)
+            If IsNothing(T) Then T = Array.Find(Allowed, Function(A As Type) A.FullName = typeName)
+            If Not IsNothing(T) Then Return T
+            Throw New System.Runtime.Serialization.SerializationException("不允许的类型：" & typeName)
+        End Function
+    End Class
+#End Region
 
 End Class
 

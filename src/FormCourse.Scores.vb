@@ -90,6 +90,7 @@ Partial Public Class FormCourse
     Handles ButtonSaved.Click
         If Not IsNothing(Thisclass) Then   '如果不是查看班级就执行保存功能
             Dim MyBinaryFormatter As BinaryFormatter = New BinaryFormatter()
+            MyBinaryFormatter.Binder = New ClassClass.ClassFileBinder
             Dim NotCourse As Boolean
             Dim MyThisc As ClassClass
             Dim SaveAdrr = Me.Thisclass.保存地址

@@ -23,6 +23,8 @@ Public Class MainTests
     <Fact> Sub ClassFileKeepsItsStudents()
         Dim cla As ClassClass = NewClass("一班", "张三", "李四")
         cla.各学生(1).在校情况.学号 = 12
+        cla.各学生(1).基本情况.相片 = New Bitmap(8, 6)
+        cla.本班表格资料.Add(New DataTablecla(0))
         cla.工作备忘 = "开家长会"
         Dim path As String = IO.Path.GetTempFileName()
         Assert.StartsWith("成功保存", cla.WriteFile(path))
@@ -32,6 +34,14 @@ Public Class MainTests
         Assert.Equal("开家长会", back.工作备忘)
         Assert.Equal(cla.班别ID, back.班别ID)
         Assert.Equal(1, back.开次数)
+        Assert.Equal(6, back.各学生(1).基本情况.相片.Height)
+        Assert.Equal("第一列", back.本班表格资料(0).表格.Columns(0).ColumnName)
+        ' A file naming a type that no class file holds is refused, not built.
+        CType(cla.本班表格资料, IList).Add(New Text.StringBuilder("x"))
+        cla.WriteFile(path)
+        OnModal(Reply(DialogResult.OK))
+        Assert.Null(New ClassClass("aclass").OpenFile(path))
+        Assert.StartsWith("不允许的类型：System.Text.StringBuilder", Shown(0))
     End Sub
 
     <Fact> Sub MemoStaysWithItsClassAndIsSaved()
